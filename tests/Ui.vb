@@ -74,6 +74,22 @@ Friend Module Ui
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
+    ''' <summary>
+    ''' Drags with the left mouse button from one screen point onto another through xdotool,
+    ''' while the forms take their events.
+    ''' </summary>
+    Friend Sub Drag(ByVal from As Drawing.Point, ByVal onto As Drawing.Point)
+        Dim mouse As Process = Process.Start("xdotool", String.Format(
+            "mousemove --sync {0} {1} mousedown 1 sleep 0.3 mousemove {2} {3} sleep 0.3 mousemove {4} {5} sleep 0.3 mouseup 1",
+            from.X, from.Y, (from.X + onto.X) \ 2, onto.Y, onto.X, onto.Y))
+        For i As Integer = 1 To 300
+            Application.DoEvents()
+            If mouse.HasExited Then Exit For
+            Thread.Sleep(20)
+        Next
+        Application.DoEvents()
+    End Sub
+
     Friend Function NewFolder() As String
         Return IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "tests-" & Guid.NewGuid().ToString("N"))).FullName
     End Function
@@ -83,7 +99,7 @@ Friend Module Ui
     ''' one is given, and returns its exit code and what it printed.
     ''' </summary>
     Friend Function RunChild(ByVal folder As String, ByVal scenario As String, Optional ByVal proxyPort As Integer = 0) As Tuple(Of Integer, String)
-        Dim info As New ProcessStartInfo("mono", """" & GetType(Ui).Assembly.Location & """ " & scenario) With {
+        Dim info As New ProcessStartInfo("mono", """" & New Uri(GetType(Ui).Assembly.CodeBase).LocalPath & """ " & scenario) With {
             .WorkingDirectory = folder, .UseShellExecute = False, .RedirectStandardOutput = True}
         If proxyPort > 0 Then info.EnvironmentVariables("http_proxy") = "http://127.0.0.1:" & proxyPort
         Using p As Process = Process.Start(info)

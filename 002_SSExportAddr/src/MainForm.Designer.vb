@@ -24,6 +24,7 @@ Partial Class MainForm
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MainForm))
+        Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.終了ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Label5 = New System.Windows.Forms.Label()
@@ -45,7 +46,17 @@ Partial Class MainForm
         Me.lbl_Input_File_Name = New System.Windows.Forms.Label()
         CType(Me.DGV_Left, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DGV_Right, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
+        '
+        'MenuStrip1
+        '
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem})
+        Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.MenuStrip1.Name = "MenuStrip1"
+        Me.MenuStrip1.Size = New System.Drawing.Size(674, 26)
+        Me.MenuStrip1.TabIndex = 12
+        Me.MenuStrip1.Text = "MenuStrip1"
         '
         'FileToolStripMenuItem
         '
@@ -65,7 +76,7 @@ Partial Class MainForm
         Me.Label5.AccessibleDescription = "Label with instructional text on dropping node onto TreeView"
         Me.Label5.AccessibleName = "Instructional Text Label for Example 2, drag target"
         Me.Label5.Font = New System.Drawing.Font("メイリオ", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label5.Location = New System.Drawing.Point(370, 73)
+        Me.Label5.Location = New System.Drawing.Point(370, 99)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(208, 20)
         Me.Label5.TabIndex = 7
@@ -76,7 +87,7 @@ Partial Class MainForm
         Me.Label6.AccessibleDescription = "Label with instructional text on dragging a node to the other TreeView."
         Me.Label6.AccessibleName = "Instructional Text Label for Example 2, drag source"
         Me.Label6.Font = New System.Drawing.Font("メイリオ", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label6.Location = New System.Drawing.Point(101, 40)
+        Me.Label6.Location = New System.Drawing.Point(101, 66)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(102, 20)
         Me.Label6.TabIndex = 2
@@ -88,7 +99,7 @@ Partial Class MainForm
         Me.Label1.AccessibleName = "Example 2 Title Label"
         Me.Label1.Font = New System.Drawing.Font("メイリオ", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label1.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Label1.Location = New System.Drawing.Point(32, 8)
+        Me.Label1.Location = New System.Drawing.Point(32, 34)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(639, 23)
         Me.Label1.TabIndex = 0
@@ -104,7 +115,7 @@ Partial Class MainForm
         Me.DGV_Left.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.Disable
         Me.DGV_Left.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.DGV_Left.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.No, Me.Column1})
-        Me.DGV_Left.Location = New System.Drawing.Point(21, 94)
+        Me.DGV_Left.Location = New System.Drawing.Point(21, 120)
         Me.DGV_Left.MultiSelect = False
         Me.DGV_Left.Name = "DGV_Left"
         Me.DGV_Left.ReadOnly = True
@@ -134,7 +145,7 @@ Partial Class MainForm
         '
         Me.Label2.AutoSize = True
         Me.Label2.Font = New System.Drawing.Font("メイリオ", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label2.Location = New System.Drawing.Point(428, 388)
+        Me.Label2.Location = New System.Drawing.Point(428, 414)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(140, 18)
         Me.Label2.TabIndex = 10
@@ -145,7 +156,7 @@ Partial Class MainForm
         Me.cmd_Execute.BackColor = System.Drawing.Color.GreenYellow
         Me.cmd_Execute.Font = New System.Drawing.Font("メイリオ", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cmd_Execute.ForeColor = System.Drawing.Color.Black
-        Me.cmd_Execute.Location = New System.Drawing.Point(576, 382)
+        Me.cmd_Execute.Location = New System.Drawing.Point(576, 408)
         Me.cmd_Execute.Name = "cmd_Execute"
         Me.cmd_Execute.Size = New System.Drawing.Size(75, 30)
         Me.cmd_Execute.TabIndex = 11
@@ -155,7 +166,7 @@ Partial Class MainForm
         'cmd_Input_File
         '
         Me.cmd_Input_File.BackColor = System.Drawing.Color.GreenYellow
-        Me.cmd_Input_File.Location = New System.Drawing.Point(20, 35)
+        Me.cmd_Input_File.Location = New System.Drawing.Point(20, 61)
         Me.cmd_Input_File.Name = "cmd_Input_File"
         Me.cmd_Input_File.Size = New System.Drawing.Size(75, 30)
         Me.cmd_Input_File.TabIndex = 1
@@ -172,7 +183,7 @@ Partial Class MainForm
         Me.DGV_Right.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.Disable
         Me.DGV_Right.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.DGV_Right.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn1, Me.Column2})
-        Me.DGV_Right.Location = New System.Drawing.Point(372, 94)
+        Me.DGV_Right.Location = New System.Drawing.Point(372, 120)
         Me.DGV_Right.MultiSelect = False
         Me.DGV_Right.Name = "DGV_Right"
         Me.DGV_Right.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
@@ -203,7 +214,7 @@ Partial Class MainForm
         '
         Me.cbx_Header.AutoSize = True
         Me.cbx_Header.Font = New System.Drawing.Font("メイリオ", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.cbx_Header.Location = New System.Drawing.Point(24, 70)
+        Me.cbx_Header.Location = New System.Drawing.Point(24, 96)
         Me.cbx_Header.Name = "cbx_Header"
         Me.cbx_Header.Size = New System.Drawing.Size(279, 22)
         Me.cbx_Header.TabIndex = 4
@@ -214,7 +225,7 @@ Partial Class MainForm
         '
         Me.cmd_Allocate.BackColor = System.Drawing.Color.LightSkyBlue
         Me.cmd_Allocate.Font = New System.Drawing.Font("メイリオ", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.cmd_Allocate.Location = New System.Drawing.Point(270, 174)
+        Me.cmd_Allocate.Location = New System.Drawing.Point(270, 200)
         Me.cmd_Allocate.Name = "cmd_Allocate"
         Me.cmd_Allocate.Size = New System.Drawing.Size(90, 30)
         Me.cmd_Allocate.TabIndex = 6
@@ -224,7 +235,7 @@ Partial Class MainForm
         'cmd_Release
         '
         Me.cmd_Release.Font = New System.Drawing.Font("メイリオ", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.cmd_Release.Location = New System.Drawing.Point(270, 265)
+        Me.cmd_Release.Location = New System.Drawing.Point(270, 291)
         Me.cmd_Release.Name = "cmd_Release"
         Me.cmd_Release.Size = New System.Drawing.Size(90, 30)
         Me.cmd_Release.TabIndex = 9
@@ -235,7 +246,7 @@ Partial Class MainForm
         '
         Me.lbl_Input_File_Name.AutoSize = True
         Me.lbl_Input_File_Name.ForeColor = System.Drawing.Color.DarkGreen
-        Me.lbl_Input_File_Name.Location = New System.Drawing.Point(194, 41)
+        Me.lbl_Input_File_Name.Location = New System.Drawing.Point(194, 67)
         Me.lbl_Input_File_Name.Name = "lbl_Input_File_Name"
         Me.lbl_Input_File_Name.Size = New System.Drawing.Size(128, 18)
         Me.lbl_Input_File_Name.TabIndex = 3
@@ -244,7 +255,7 @@ Partial Class MainForm
         'MainForm
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
-        Me.ClientSize = New System.Drawing.Size(674, 422)
+        Me.ClientSize = New System.Drawing.Size(674, 448)
         Me.Controls.Add(Me.lbl_Input_File_Name)
         Me.Controls.Add(Me.cmd_Release)
         Me.Controls.Add(Me.cmd_Allocate)
@@ -257,20 +268,25 @@ Partial Class MainForm
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.Label6)
         Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.MenuStrip1)
         Me.Cursor = System.Windows.Forms.Cursors.Default
         Me.Font = New System.Drawing.Font("メイリオ", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = "MainForm"
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
         Me.Text = "　産直サポーター：顧客データの取り込み"
         Me.TopMost = True
         CType(Me.DGV_Left, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DGV_Right, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MenuStrip1.ResumeLayout(False)
+        Me.MenuStrip1.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label

@@ -265,6 +265,9 @@ Public Class MainForm
 
         '左	
         Release_Left_Color()
+        ' 99 unassigns the released field, so it is written as "" again.
+        L_Row = 99
+        Allocate_Number()
 
     End Sub
 
@@ -380,6 +383,9 @@ Public Class MainForm
 
         txtParser.Close()
         TextFile.Close()
+
+        ' The skipped first record is not one of those written.
+        If cbx_Header.Checked = True And Write_Cnt > 0 Then Write_Cnt = Write_Cnt - 1
 
         MessageBox.Show("お疲れ様でした。出力が完了しました。" & vbCr & vbCr &
                         "出力した件数は " & Write_Cnt.ToString & " 件です。" & vbCr &
