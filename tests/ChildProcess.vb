@@ -24,6 +24,12 @@ Module ChildProcess
             Case "002-start"
                 Start(New SS_Export_Addr.My.MyApplication(), "MainForm",
                       Sub(f) f.MainMenuStrip.Items.OfType(Of ToolStripMenuItem).Single(Function(m) m.Text = "File").DropDownItems(0).PerformClick())
+            Case "003-show"
+                Answer(args(1))
+                Dim f As New Yubin_Update.Yubin_Update()
+                f.Show()
+            Case "003-start"
+                Start(New Yubin_Update.My.MyApplication(), "Yubin_Update", Sub(f) CType(f, Yubin_Update.Yubin_Update).btn_Quit.PerformClick())
         End Select
         Console.WriteLine("returned")
         Environment.Exit(3)

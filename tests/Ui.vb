@@ -14,6 +14,8 @@ Friend Module Ui
     Private WithEvents Poll As System.Windows.Forms.Timer
     Private ReadOnly Work As New Concurrent.BlockingCollection(Of Action)
     Private UiThread As Thread
+    ''' <summary>The folder of this assembly and of the programs that it references.</summary>
+    Friend ReadOnly Bin As String = IO.Path.GetDirectoryName(New Uri(GetType(Ui).Assembly.CodeBase).LocalPath)
 
     ''' <summary>
     ''' Queues the answer to the next modal form: the button to click, after typing fileName into a
@@ -99,7 +101,7 @@ Friend Module Ui
     ''' one is given, and returns its exit code and what it printed.
     ''' </summary>
     Friend Function RunChild(ByVal folder As String, ByVal scenario As String, Optional ByVal proxyPort As Integer = 0) As Tuple(Of Integer, String)
-        Dim info As New ProcessStartInfo("mono", """" & New Uri(GetType(Ui).Assembly.CodeBase).LocalPath & """ " & scenario) With {
+        Dim info As New ProcessStartInfo("mono", """" & IO.Path.Combine(Bin, "Tests.exe") & """ " & scenario) With {
             .WorkingDirectory = folder, .UseShellExecute = False, .RedirectStandardOutput = True}
         If proxyPort > 0 Then info.EnvironmentVariables("http_proxy") = "http://127.0.0.1:" & proxyPort
         Using p As Process = Process.Start(info)
