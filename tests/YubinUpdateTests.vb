@@ -52,22 +52,32 @@ Public Class YubinUpdateTests
         Return CStr(GetType(Yubin_Update.Yubin_Update).GetField(field, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
     End Function
 
+    ''' <summary>
+    ''' Runs body on a new Yubin_Update, not yet shown, whose requests go through the proxy to a
+    ''' VendorSite dated 2026/12/01.
+    ''' </summary>
+    Private Shared Sub OnForm(ByVal installer As Boolean, ByVal body As Action(Of Yubin_Update.Yubin_Update))
+        Using site As New VendorSite("2026/12/01", installer)
+            OnUi(Sub()
+                     WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", site.Port)
+                     Using f As New Yubin_Update.Yubin_Update()
+                         body(f)
+                     End Using
+                 End Sub)
+        End Using
+    End Sub
+
     <Theory>
     <InlineData("2026/11/01", True)>
     <InlineData(Nothing, True)>
     <InlineData("2026/12/01", False)>
     Public Sub StartComparesTheServersDateWithTheLocalOne(ByVal localDate As String, ByVal newer As Boolean)
-        Using site As New VendorSite("2026/12/01", False)
-            OnUi(Sub()
-                     WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", site.Port)
-                     Using f As New Yubin_Update.Yubin_Update()
-                         If localDate IsNot Nothing Then IO.File.WriteAllText(PathOf(f, "Local_Path"), localDate)
-                         f.Show()
-                         Assert.Equal(newer, f.btn_Execute.Enabled)
-                         Assert.StartsWith(If(newer, "最新版の郵便番号辞書が見つかりました。", "お使いの郵便番号辞書は最新版です。"), f.lbl_msg.Text)
-                     End Using
-                 End Sub)
-        End Using
+        OnForm(False, Sub(f)
+                          If localDate IsNot Nothing Then IO.File.WriteAllText(PathOf(f, "Local_Path"), localDate)
+                          f.Show()
+                          Assert.Equal(newer, f.btn_Execute.Enabled)
+                          Assert.StartsWith(If(newer, "最新版の郵便番号辞書が見つかりました。", "お使いの郵便番号辞書は最新版です。"), f.lbl_msg.Text)
+                      End Sub)
     End Sub
 
     ''' <summary>
@@ -77,10 +87,7 @@ Public Class YubinUpdateTests
     ''' </summary>
     <Fact>
     Public Sub ExecuteRunsTheDownloadedInstallerAndTakesTheServersDate()
-        Using site As New VendorSite("2026/12/01", True)
-            OnUi(Sub()
-                     WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", site.Port)
-                     Using f As New Yubin_Update.Yubin_Update()
+        OnForm(True, Sub(f)
                          IO.File.WriteAllText(PathOf(f, "Local_Path"), "2026/11/01")
                          Dim save As String = PathOf(f, "Save_Path")
                          Dim link As String = save.Substring(2).Replace("\", "/")
@@ -94,23 +101,16 @@ Public Class YubinUpdateTests
                          Assert.Equal("2026/12/01", IO.File.ReadAllText(PathOf(f, "Local_Path")))
                          Assert.False(IO.File.Exists(save))
                          Assert.False(IO.File.Exists(PathOf(f, "Temp_Path")))
-                     End Using
-                 End Sub)
-        End Using
+                     End Sub)
     End Sub
 
     <Fact>
     Public Sub ExecuteWithNoInstallerOnTheServerShowsErr11()
-        Using site As New VendorSite("2026/12/01", False)
-            OnUi(Sub()
-                     WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", site.Port)
-                     Using f As New Yubin_Update.Yubin_Update()
-                         f.Show()
-                         f.btn_Execute.PerformClick()
-                         Assert.StartsWith("ERR_11" & vbCr, f.lbl_msg.Text)
-                     End Using
-                 End Sub)
-        End Using
+        OnForm(False, Sub(f)
+                          f.Show()
+                          f.btn_Execute.PerformClick()
+                          Assert.StartsWith("ERR_11" & vbCr, f.lbl_msg.Text)
+                      End Sub)
     End Sub
 
     ''' <summary>With the server down the prompt's No ends the process; a server with no date file ends it after ERR_01.</summary>
