@@ -7,7 +7,7 @@ Public Class MainFormTests
     Friend Shared Function LoadCsv(ByVal f As MainForm, ByVal name As String) As String
         Dim path As String = IO.Path.GetFullPath(name)
         IO.File.WriteAllText(path, "番号,名前,電話,メール" & vbCrLf & "1001,山田太郎,03-1111,a@example.jp" & vbCrLf &
-                             "1002,""佐藤,花子"",06-2222,b@example.jp" & vbCrLf, Text.Encoding.GetEncoding("shift_jis"))
+                             "1002,""佐藤,花子"",06-2222,b@example.jp" & vbCrLf & "1003,""小""""林""" & vbCrLf, Text.Encoding.GetEncoding("shift_jis"))
         Answer("Open", path)
         f.cmd_Input_File.PerformClick()
         Return path
@@ -20,7 +20,7 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
-    Public Sub SelectListsTheFirstRecordsFieldsAndACancelChangesNothing()
+    Public Sub SelectListsTheFirstRecordsFieldsClearsAssignmentsAndACancelChangesNothing()
         OnUi(Sub()
                  Using f As New MainForm()
                      f.Show()
@@ -35,6 +35,12 @@ Public Class MainFormTests
                      f.cmd_Input_File.PerformClick()
                      Assert.Equal(4, f.DGV_Left.Rows.Count)
                      Assert.Equal(shown, f.lbl_Input_File_Name.Text)
+
+                     Allocate(f, 1, 3)
+                     LoadCsv(f, "in.csv")
+                     Assert.Equal("", f.DGV_Right.Item(1, 3).Value)
+                     Assert.Equal(Drawing.Color.White, f.DGV_Right.Item(1, 3).Style.BackColor)
+                     Assert.False(f.cmd_Execute.Enabled)
                  End Using
              End Sub)
     End Sub
@@ -136,7 +142,8 @@ Public Class MainFormTests
             """顧客番号"",""氏名"",""電話"",""郵便"",""都道府県"",""住所1"",""住所2"",""氏名カナ"",""メール"",""FAX"",""備考""",
             """番号"",""名前"","""","""","""","""","""","""",""メール"","""",""""",
             """1001"",""山田太郎"","""","""","""","""","""","""",""a@example.jp"","""",""""",
-            """1002"",""佐藤,花子"","""","""","""","""","""","""",""b@example.jp"","""","""""}
+            """1002"",""佐藤,花子"","""","""","""","""","""","""",""b@example.jp"","""",""""",
+            """1003"",""小""""林"","""","""","""","""","""","""","""","""","""""}
         If header Then records.RemoveAt(1)
         Assert.Equal(records, IO.File.ReadAllLines(IO.Directory.GetFiles(folder, "*顧客データ.csv").Single(), Text.Encoding.Default))
         Assert.Contains("出力 完了: お疲れ様でした。出力が完了しました。" & vbCr & vbCr & "出力した件数は " & (records.Count - 1) & " 件です。", run.Item2)

@@ -67,6 +67,7 @@ Public Class YubinUpdateTests
         End Using
     End Sub
 
+    ''' <summary>A second start after one closed without running the update finds the same.</summary>
     <Theory>
     <InlineData("2026/11/01", True)>
     <InlineData(Nothing, True)>
@@ -77,6 +78,10 @@ Public Class YubinUpdateTests
                           f.Show()
                           Assert.Equal(newer, f.btn_Execute.Enabled)
                           Assert.StartsWith(If(newer, "最新版の郵便番号辞書が見つかりました。", "お使いの郵便番号辞書は最新版です。"), f.lbl_msg.Text)
+                          Using again As New Yubin_Update.Yubin_Update()
+                              again.Show()
+                              Assert.Equal(newer, again.btn_Execute.Enabled)
+                          End Using
                       End Sub)
     End Sub
 

@@ -171,6 +171,15 @@ Public Class MainForm
         alloc_FAX = 99
         alloc_備考 = 99
 
+        ' The assignments made for the previous file are cleared with them.
+        For Row As Integer = 0 To DGV_Right.Rows.Count - 1
+            DGV_Right.Item(1, Row).Value = ""
+            DGV_Right.Item(0, Row).Style.BackColor = Color.White
+            DGV_Right.Item(1, Row).Style.BackColor = Color.White
+        Next
+        cmd_Release.Enabled = False
+        cmd_Execute.Enabled = False
+
     End Sub
 
 #End Region
@@ -353,11 +362,23 @@ Public Class MainForm
             ' -1 so that the first increment makes the first field index 0, matching the grid row
             ' indexes stored in alloc_*.
             LineCnt = -1
+            ' A field past the end of a shorter record is written as "", not as the previous record's.
+            str_顧客番号 = ""
+            str_氏名 = ""
+            str_電話 = ""
+            str_郵便番号 = ""
+            str_都道府県 = ""
+            str_住所1 = ""
+            str_住所2 = ""
+            str_氏名カナ = ""
+            str_メール = ""
+            str_FAX = ""
+            str_備考 = ""
 
             '行の加工
             For Each col As String In splittedResult
                 LineCnt = LineCnt + 1
-                Contents = col
+                Contents = col.Replace("""", """""")
                 create_Output_Line()
             Next
 
@@ -426,7 +447,7 @@ Public Class MainForm
     ''' <summary>
     ''' Stores Contents in every output field mapped to the current 0-based field index LineCnt. Two
     ''' fields mapped to the same column both get its value. A field with no mapping is never
-    ''' assigned, so it stays Nothing and is written as "".
+    ''' assigned, so it stays "" and is written as "".
     ''' </summary>
     Private Sub create_Output_Line()
 
@@ -513,11 +534,11 @@ Public Class MainForm
 #Region " 説明 "
 
     ''' <summary>
-    ''' Each hover makes a new ToolTip in components, and the form disposes of these with itself.
+    ''' The hovers share ToolTip1, which the designer makes in components.
     ''' </summary>
     Private Sub cmd_Input_File_MouseHover(sender As Object, e As EventArgs) Handles cmd_Input_File.MouseHover
 
-        ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        If ToolTip1 Is Nothing Then ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         ToolTip1.InitialDelay = 600
         ToolTip1.AutoPopDelay = 5000
         ToolTip1.SetToolTip(Me.cmd_Input_File, "顧客マスターに取り込む" & vbCr & "「元のファイル」を選択してください。")
@@ -528,7 +549,7 @@ Public Class MainForm
     Private Sub cmd_Allocate_MouseHover(sender As Object, e As EventArgs) Handles cmd_Allocate.MouseHover
 
 
-        ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        If ToolTip1 Is Nothing Then ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         ToolTip1.InitialDelay = 600
         ToolTip1.AutoPopDelay = 5000
         ToolTip1.SetToolTip(Me.cmd_Allocate, "左側の項目を右側の項目に割り付けます。" & vbCr & "［割り付け］を行うと、左側の内容が右側に表示されます。" & vbCr & vbCr &
@@ -539,7 +560,7 @@ Public Class MainForm
     Private Sub cmd_Release_MouseHover(sender As Object, e As EventArgs) Handles cmd_Release.MouseHover
 
 
-        ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        If ToolTip1 Is Nothing Then ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         ToolTip1.InitialDelay = 600
         ToolTip1.AutoPopDelay = 5000
         ToolTip1.SetToolTip(Me.cmd_Release, "右側に割り付けた項目を解除します。" & vbCr & "右側の項目を選択して［解除］してください。")
@@ -549,7 +570,7 @@ Public Class MainForm
     Private Sub cmd_Execute_MouseHover(sender As Object, e As EventArgs) Handles cmd_Execute.MouseHover
 
 
-        ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        If ToolTip1 Is Nothing Then ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         ToolTip1.InitialDelay = 600
         ToolTip1.AutoPopDelay = 5000
         ToolTip1.SetToolTip(Me.cmd_Execute, "データを取り込みます（インポートします）。" & vbCr & "割り付けが正しいかを確認し［実行］してください。")
@@ -559,7 +580,7 @@ Public Class MainForm
     Private Sub cbx_Header_MouseHover(sender As Object, e As EventArgs) Handles cbx_Header.MouseHover
 
 
-        ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        If ToolTip1 Is Nothing Then ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         ToolTip1.InitialDelay = 600
         ToolTip1.AutoPopDelay = 5000
         ToolTip1.SetToolTip(Me.cbx_Header, "データの先頭行が項目名（見出し）の場合にチェックしてください。" & vbCr & "チェックされている場合は、先頭行は取り込まれません。")

@@ -63,7 +63,7 @@ Public Class Yubin_Update
 
         ' ローカル情報を読み込む
         ' ローカルに DateFile_Yubin.txt があるときは取り込む
-        ' なければサーバー情報をローカルにコピーする
+        ' なければ空のローカル情報を作る（サーバー情報は更新を実行したときにコピーする）
 
         If File.Exists(Local_Path) Then
             'Load DateFile.txt as Local_Info
@@ -73,7 +73,7 @@ Public Class Yubin_Update
             TextFile.Close()
 
         Else
-            File.Copy(Temp_Path, Local_Path)
+            File.WriteAllText(Local_Path, "")
 
         End If
 
