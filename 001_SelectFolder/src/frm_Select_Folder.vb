@@ -6,7 +6,7 @@ Public Class frm_Select_Folder
 
     Private Sub cmd_Select_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_Select.Click
         If rbn_1.Checked = False And rbn_2.Checked = False Then
-            MessageBox.Show("バックアップ先が選択されていません。" + Chr(13) + "バックアップ先１または２にチェックを入れてください。", "通知")
+            MessageBox.Show("バックアップ先が選択されていません。" + vbCr + "バックアップ先１または２にチェックを入れてください。", "通知")
             Exit Sub
         End If
 
@@ -22,7 +22,7 @@ Public Class frm_Select_Folder
 
         ' 選択後の処理
         If dResult = Windows.Forms.DialogResult.OK Then
-            lbl_msg.Text = FolderBrowserDialog1.SelectedPath + Chr(13) + "上のドライブ／フォルダーが選択されました。" + Chr(13) +
+            lbl_msg.Text = FolderBrowserDialog1.SelectedPath + vbCr + "上のドライブ／フォルダーが選択されました。" + vbCr +
                             "これでよければ［保存］してください。"
             str_Target_Path = FolderBrowserDialog1.SelectedPath
             cmd_Save.Enabled = True
@@ -42,9 +42,9 @@ Public Class frm_Select_Folder
         ' exactly one. For example, D:\Backup becomes "D:\Backup\" and D:\ becomes "D:\", quotes
         ' included.
         If str_Target_Path.Substring(str_Target_Path.Length - 1, 1) <> "\" Then
-            str_Target_Path = Chr(34) + str_Target_Path + "\" + Chr(34)     ' にしてからファイル書き込み
+            str_Target_Path = ControlChars.Quote + str_Target_Path + "\" + ControlChars.Quote     ' にしてからファイル書き込み
         Else
-            str_Target_Path = Chr(34) + str_Target_Path + Chr(34)           ' にしてからファイル書き込み
+            str_Target_Path = ControlChars.Quote + str_Target_Path + ControlChars.Quote           ' にしてからファイル書き込み
         End If
 
         ' The slot file is overwritten in the system ANSI code page, and its folder must already
