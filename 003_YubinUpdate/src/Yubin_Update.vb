@@ -3,7 +3,7 @@ Imports System.IO
 
 Public Class Yubin_Update
 
-    Dim Conneted_Yes As Boolean = False
+    Dim Connected_Yes As Boolean = False
 
     Private Save_Path As String = "C:\産直サポーター\各種設定\SS_YubinDic.exe"
     Private Temp_Path As String = "C:\産直サポーター\各種設定\Server_Info.txt"
@@ -13,7 +13,7 @@ Public Class Yubin_Update
     Private TextFile As StreamReader
     Dim client As New WebClient()
 
-    Private Sub frm_Yubin_Update_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Yubin_Update_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         TopMost = True
 
@@ -123,12 +123,12 @@ Public Class Yubin_Update
         If IsInternetConnected() Then Exit Sub
 
         ' 接続が完了するまで無限ループ
-        While Not Conneted_Yes
+        While Not Connected_Yes
             ' 接続されていないか、あるいはサーバーのホームページが返ってこない。
             If MessageBox.Show("インターネットに接続されていないか、あるいは" & vbCr & "サンプル商会のサーバーが停止している可能性があります。" & vbCr & "再試行しますか？", "接続確認", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 System.Threading.Thread.Sleep(1000)
                 If IsInternetConnected() Then
-                    Conneted_Yes = True
+                    Connected_Yes = True
                 End If
 
             Else
